@@ -71,7 +71,7 @@ L2:
 		NewValue.Enabled = False
 		PropertyList.Enabled = False
 		ChannelList.Enabled = False
-		ErrorStatus.Text = ""
+		PropertyAttrib.Text = ""
 	End Sub
 	
 	Private Sub JSR_Simple_ActiveX_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
