@@ -229,7 +229,7 @@ L0:
 	
 	Private Sub SetButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SetButton.Click
 		Dim n As Object
-		Dim NewValueEnum As Short
+		Dim NewValueEnum As Integer
 		On Error GoTo L0
 
 		If CurrentPropertyType = JSR_TypeEnum.JSR_TYPE_DOUBLE Then
@@ -241,8 +241,6 @@ L0:
 		Else
 			n = NewValue.SelectedIndex
 			If ((CurrentPropertyType = JSR_TypeEnum.JSR_TYPE_INT32Enum Or CurrentPropertyType = JSR_TypeEnum.JSR_TYPE_INT32_FLAG) Or CurrentPropertyAttrib And JSR_AttribEnum.JSR_ATTRIB_ENUMERATED) And (n >= 0) Then
-				' The value is narrowed to Short, so an ID outside -32768 to 32767 raises an
-				' overflow and goes to L0.
 				NewValueEnum = Microsoft.VisualBasic.Compatibility.VB6.GetItemData(NewValue, n)
 				ic.PropertyInt32(CurrentProperty) = NewValueEnum
 				' The NewValue ComboBox is an editable drop-down list,
@@ -256,12 +254,12 @@ L0:
 		Update_PropertyValue()
 		GoTo L1
 L0: 
-		' On failure the typed text is kept for correction, and only the library's last error is
-		' shown.
-		Resume L2
+		' On failure the typed text is kept for correction, and the error's own text is shown,
+		' also when the text could not be converted and the library was never called.
+		ErrorStatus.Text = Err.Description
+		Exit Sub
 L1: 
 		NewValue.Text = ""
-L2: 
 		ErrorStatus.Text = ic.LastErrorString
 	End Sub
 	

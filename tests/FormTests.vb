@@ -113,6 +113,8 @@ Public Class FormTests
 			Assert.Equal("The value is out of range.", f.ErrorStatus.Text)
 			Assert.Equal("70", f.NewValue.Text)
 			Pick(f, "JSR_PROPERTY_ENERGY")
+			SetTo(f, "40000")
+			Assert.Equal("The value is out of range.", f.ErrorStatus.Text)
 			SetTo(f, "9")
 			Assert.Equal("The value is out of range.", f.ErrorStatus.Text)
 			Assert.Equal("1 - Medium", f.PropertyValue.Text)
