@@ -142,11 +142,6 @@ L0:
 		ChannelList.SelectedIndex = 0
 		GoTo L2
 L1: 
-		Dim ig As Object
-		Dim str As Object
-		ig = ic.LastError
-		str = ic.LastErrorString
-		ig = ic.LastError
 		Resume Next
 L2: 
 		ErrorStatus.Text = ic.LastErrorString
