@@ -20,7 +20,7 @@ Friend Class JSR_Simple_ActiveX
 		Dim i As Object
 		Dim Attrib As JSR_AttribEnum
 		Dim DataType As JSR_TypeEnum
-		Dim Temp As Object
+		Dim InfoName As Object
 		i = 1
 		' Property IDs start at 1, so ID 0 is never listed.
 		Do While (i < JSR_PropertyIDEnum.JSR_NUM_PROPERTIES)
@@ -31,9 +31,9 @@ Friend Class JSR_Simple_ActiveX
 			If Attrib And JSR_AttribEnum.JSR_ATTRIB_LABORATORY_MODE Or DataType = JSR_TypeEnum.JSR_TYPE_ERROR Then
 				
 			Else
-				Temp = ic.PropertyInfoName(i)
-				If (Temp <> "") Then
-					PropertyList.Items.Add(Temp)
+				InfoName = ic.PropertyInfoName(i)
+				If (InfoName <> "") Then
+					PropertyList.Items.Add(InfoName)
 					' Once properties are skipped, list positions no longer match IDs, so each row
 					' keeps its ID for PropertyList_SelectedIndexChanged to read back.
 					Microsoft.VisualBasic.Compatibility.VB6.SetItemData(PropertyList, PropertyList.Items.Count - 1, i)
@@ -43,7 +43,7 @@ Friend Class JSR_Simple_ActiveX
 		Loop 
 		GoTo L2
 L1: 
-		Temp = ""
+		InfoName = ""
 		' A failing query just moves on to the next statement, so one bad property does not stop
 		' the listing.
 		Resume Next
@@ -154,7 +154,7 @@ L2:
 	Private Sub PropertyList_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PropertyList.SelectedIndexChanged
 		Dim Index As Object
 		Dim PropertyId As Object
-		Dim tmp As Object
+		Dim AttribText As Object
 		Dim Name As String
 		
 		On Error GoTo L0
@@ -165,18 +165,18 @@ L2:
 		PropertyName.Text = ic.PropertyInfoDisplayName(CurrentProperty)
 		PropertyType.Text = ic.PropertyInfoDataTypeName(CurrentProperty)
 		CurrentPropertyAttrib = ic.PropertyInfoAttribute(CurrentProperty)
-		tmp = ""
+		AttribText = ""
 		NewValue.Text = ""
 		NewValue.Items.Clear()
 		ErrorStatus.Text = ""
 		If (CurrentPropertyAttrib And JSR_AttribEnum.JSR_ATTRIB_READ) <> 0 Then
-			tmp = tmp + "R"
+			AttribText = AttribText + "R"
 			GetButton.Enabled = True
 		Else
 			GetButton.Enabled = False
 		End If
 		If (CurrentPropertyAttrib And JSR_AttribEnum.JSR_ATTRIB_WRITE) <> 0 Then
-			tmp = tmp + "W"
+			AttribText = AttribText + "W"
 			NewValue.Enabled = True
 			SetButton.Enabled = True
 		Else
@@ -184,35 +184,35 @@ L2:
 			SetButton.Enabled = False
 		End If
 		If (CurrentPropertyAttrib And JSR_AttribEnum.JSR_ATTRIB_VOLATILE) <> 0 Then
-			tmp = tmp + "V"
+			AttribText = AttribText + "V"
 		End If
 		If (CurrentPropertyAttrib And JSR_AttribEnum.JSR_ATTRIB_IDLE_UPDATED) <> 0 Then
-			tmp = tmp + "I"
+			AttribText = AttribText + "I"
 		End If
 		If (CurrentPropertyAttrib And JSR_AttribEnum.JSR_ATTRIB_LABORATORY_MODE) <> 0 Then
-			tmp = tmp + "L"
+			AttribText = AttribText + "L"
 		End If
-		PropertyAttrib.Text = tmp
+		PropertyAttrib.Text = AttribText
 		
 		' The type and attributes must be stored before Update_PropertyValue, which reads both.
 		CurrentPropertyType = ic.PropertyInfoDataType(CurrentProperty)
 		Update_PropertyValue()
 		If (CurrentPropertyAttrib And JSR_AttribEnum.JSR_ATTRIB_WRITE) Then
 			If (CurrentPropertyType = JSR_TypeEnum.JSR_TYPE_INT32Enum Or CurrentPropertyType = JSR_TypeEnum.JSR_TYPE_INT32_FLAG) Or CurrentPropertyAttrib And JSR_AttribEnum.JSR_ATTRIB_ENUMERATED Then
-				Dim ig As Object
-				Dim iGmax As Object
-				ig = ic.PropertyMinValueInt32(CurrentProperty)
-				iGmax = ic.PropertyMaxValueInt32(CurrentProperty)
+				Dim EnumValue As Object
+				Dim MaxEnumValue As Object
+				EnumValue = ic.PropertyMinValueInt32(CurrentProperty)
+				MaxEnumValue = ic.PropertyMaxValueInt32(CurrentProperty)
 				' The body runs at least once, even if the minimum exceeds the maximum. With a
 				' minimum of 0 and a maximum of 2, it adds "0 - …", "1 - …" and "2 - …" with
 				' ItemData 0, 1 and 2.
 				Do 
-					Name = ig
-					Name = Name & " - " & ic.FormatPropertyValueInt32(CurrentProperty, ig)
+					Name = EnumValue
+					Name = Name & " - " & ic.FormatPropertyValueInt32(CurrentProperty, EnumValue)
 					NewValue.Items.Add(Name)
-					Microsoft.VisualBasic.Compatibility.VB6.SetItemData(NewValue, NewValue.Items.Count - 1, ig)
-					ig = ig + 1
-				Loop While ig <= iGmax
+					Microsoft.VisualBasic.Compatibility.VB6.SetItemData(NewValue, NewValue.Items.Count - 1, EnumValue)
+					EnumValue = EnumValue + 1
+				Loop While EnumValue <= MaxEnumValue
 			End If
 		End If
 		
