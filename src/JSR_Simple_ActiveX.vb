@@ -16,7 +16,7 @@ Friend Class JSR_Simple_ActiveX
 		ic.Channel = ChannelList.SelectedIndex
 		
 		PropertyList.Items.Clear()
-		On Error GoTo L1
+		On Error GoTo ErrorHandler
 		Dim i As Object
 		Dim Attrib As JSR_AttribEnum
 		Dim DataType As JSR_TypeEnum
@@ -41,13 +41,13 @@ Friend Class JSR_Simple_ActiveX
 			End If
 			i = i + 1
 		Loop 
-		GoTo L2
-L1: 
+		GoTo ListFilled
+ErrorHandler: 
 		InfoName = ""
 		' A failing query just moves on to the next statement, so one bad property does not stop
 		' the listing.
 		Resume Next
-L2: 
+ListFilled: 
 		PropertyList.Enabled = True
 		' Selecting the first entry fires PropertyList_SelectedIndexChanged, which shows that
 		' property's details.
@@ -94,11 +94,11 @@ L2:
 		NewValue.Enabled = False
 		PropertyList.Enabled = False
 		ChannelList.Enabled = False
-		On Error GoTo L0
+		On Error GoTo ErrorHandler
 		' Closing when nothing is open may fail, so the error is ignored.
 		ic.Close()
 		Exit Sub
-L0: 
+ErrorHandler: 
 		Resume Next
 	End Sub
 	
@@ -113,7 +113,7 @@ L0:
 		
 		ic.Close()
 		
-		On Error GoTo L1
+		On Error GoTo ErrorHandler
 		ChannelList.Items.Clear()
 		
 		' The Options index is passed as is and the Model index shifted by one, so reordering
@@ -140,10 +140,10 @@ L0:
 		' Setting the index fires ChannelList_SelectedIndexChanged, which fills the property list
 		' for channel 0.
 		ChannelList.SelectedIndex = 0
-		GoTo L2
-L1: 
+		GoTo Opened
+ErrorHandler: 
 		Resume Next
-L2: 
+Opened: 
 		ErrorStatus.Text = ic.LastErrorString
 		
 		CloseButton.Enabled = True
@@ -157,7 +157,7 @@ L2:
 		Dim AttribText As Object
 		Dim Name As String
 		
-		On Error GoTo L0
+		On Error GoTo ErrorHandler
 		
 		Index = PropertyList.SelectedIndex
 		PropertyId = Microsoft.VisualBasic.Compatibility.VB6.GetItemData(PropertyList, Index)
@@ -217,7 +217,7 @@ L2:
 		End If
 		
 		Exit Sub
-L0: 
+ErrorHandler: 
 		ErrorStatus.Text = ic.LastErrorString
 		Resume Next
 	End Sub
@@ -225,7 +225,7 @@ L0:
 	Private Sub SetButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SetButton.Click
 		Dim n As Object
 		Dim NewValueEnum As Integer
-		On Error GoTo L0
+		On Error GoTo ErrorHandler
 
 		If CurrentPropertyType = JSR_TypeEnum.JSR_TYPE_DOUBLE Then
 			Dim NewValueDouble As Double
@@ -247,13 +247,13 @@ L0:
 		End If
 		' Reading back shows the value the library actually holds after the set.
 		Update_PropertyValue()
-		GoTo L1
-L0: 
+		GoTo ValueSet
+ErrorHandler: 
 		' On failure the typed text is kept for correction, and the error's own text is shown,
 		' also when the text could not be converted and the library was never called.
 		ErrorStatus.Text = Err.Description
 		Exit Sub
-L1: 
+ValueSet: 
 		NewValue.Text = ""
 		ErrorStatus.Text = ic.LastErrorString
 	End Sub
